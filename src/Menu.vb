@@ -76,6 +76,8 @@ Public Class Menu
         If n3.Checked = True And o3.Checked = True Then
             newGoal.Visible = False
             nText.Visible = False
+            openGoal.Visible = False
+            oText.Visible = False
             ' On the Open tab, Start stays disabled until a file path is chosen.
             If (tabs.SelectedIndex = 1 And StrComp(openPath.Text, "") = 0) Then
                 newStart.Enabled = False
@@ -87,6 +89,8 @@ Public Class Menu
         Else
             newGoal.Visible = True
             nText.Visible = True
+            openGoal.Visible = True
+            oText.Visible = True
             ' Both tabs share one goal, so both boxes must hold the same valid number. The range
             ' is exclusive, 0 < goal < 9999. Both Start buttons always get the same state.
             If IsNumeric(newGoal.Text) = True And IsNumeric(openGoal.Text) = True And StrComp(newGoal.Text, "") <> 0 And StrComp(openGoal.Text, "") <> 0 Then
