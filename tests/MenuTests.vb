@@ -17,10 +17,10 @@ Public Class MenuTests
                                                 menu.openPath.Text = ""
                                                 menu.openGoal.Text = ""
                                                 menu.o3.Checked = True
-                                                Assert.False(menu.openStart.Enabled)
+                                                Assert.False(menu.openStart.Enabled Or menu.openGoal.Visible)
                                                 SelectTab(menu, 0)
                                                 Assert.True(menu.n3.Checked And menu.newStart.Enabled)
-                                                Assert.False(menu.newGoal.Visible Or menu.openGoal.Visible)
+                                                Assert.False(menu.newGoal.Visible)
                                                 menu.Close()
                                             End Sub)
                        WaitFor(Function() Application.OpenForms.Count = 1)

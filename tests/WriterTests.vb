@@ -19,9 +19,7 @@ Public Class WriterTests
                        WaitFor(Function() writer.method = 1)
                        Assert.InRange(CType(writer.logo.Image, Bitmap).GetPixel(0, 0).A, 63, 64)
                        writer.textArea.Text = "one  two" & vbCrLf
-                       Threading.Thread.Sleep(1100)
-                       Application.DoEvents()
-                       Assert.Equal(66, writer.progressBar.Value)
+                       WaitFor(Function() writer.progressBar.Value = 66)
                        writer.Close()
                        Assert.True(writer.Visible)
                        Assert.False(writer.saveAndQuit.Available)
