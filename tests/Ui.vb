@@ -1,5 +1,3 @@
-Imports System.Threading
-
 ' Forms and My.Forms belong to one thread: each test runs its body on a fresh STA thread, and
 ' acts inside the program's modal dialogs from timers of that thread's message loop.
 Module Ui

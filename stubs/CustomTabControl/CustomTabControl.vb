@@ -1,7 +1,5 @@
 ' Stand-in for the third-party JacksonSoft CustomTabControl: a plain TabControl that takes the
 ' style settings src/Menu.Designer.vb gives it, with only the members the designer uses.
-Imports System.Drawing
-
 Namespace Global.System.Windows.Forms
 
     Public Enum TabStyle
