@@ -13,7 +13,7 @@ Public Module [Core]
     End Sub
 
     Private Function [AssemblyResolve](ByVal sender As Object, ByVal e As ResolveEventArgs) As [System].Reflection.Assembly
-        Dim name As String = [String].Format("Writer.JacksonSoft.CustomTabControl.dll", e.Name.Split(","c)(0))
+        Dim name As String = [String].Format("Writer.{0}.dll", e.Name.Split(","c)(0))
 
         Using stream As Stream = [Assembly].GetExecutingAssembly().GetManifestResourceStream(name)
             ' Nothing tells the runtime this handler could not supply the assembly.

@@ -156,14 +156,14 @@ Public Class Menu
             Writer.method = 1
             ' The word goal is absolute: existing words plus words to add. A 1200-word file with a
             ' goal of 300 gives 1500.
-            Writer.goal = Writer.goal + Integer.Parse(newGoal.Text)
+            Writer.goal = Writer.goal + CInt(newGoal.Text)
             Writer.textAreaPanel.Visible = True
             Writer.progressBar.Visible = True
             Writer.logo.Image = Writer.SetOpacity(My.Resources.logo, 0.25F)
         ElseIf n2.Checked = True Then
             Writer.method = 2
             ' Minutes are stored as seconds, so 25 becomes 1500.
-            Writer.goal = Integer.Parse(newGoal.Text) * 60
+            Writer.goal = CInt(newGoal.Text * 60)
             Writer.textAreaPanel.Visible = True
             Writer.progressBar.Visible = True
             Writer.logo.Image = Writer.SetOpacity(My.Resources.logo, 0.25F)

@@ -11,7 +11,7 @@ Class SynolinToolStrip
 
     Protected Overrides Sub OnRenderImageMargin(ByVal e As ToolStripRenderEventArgs)
         Try
-            e.Graphics.FillRectangle(New SolidBrush(Color.WhiteSmoke), e.AffectedBounds)
+            e.Graphics.FillRectangle(Brushes.WhiteSmoke, e.AffectedBounds)
         Catch ex As Exception
         End Try
     End Sub

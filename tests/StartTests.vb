@@ -19,6 +19,8 @@ Public Class StartTests
                        ' Loaded by Core from the bytes embedded in Writer.exe, so it has no file.
                        Assert.Equal("JacksonSoft.CustomTabControl", tabs.GetName().Name)
                        Assert.Equal("", tabs.Location)
+                       ' Core answers only for the embedded assembly; other names stay missing.
+                       Assert.Throws(Of IO.FileNotFoundException)(Function() Reflection.Assembly.Load("Writer.Missing"))
                        Assert.Equal(1, hooked)
                        Assert.Equal(-1, PlayKeyEvent(256, 27, 0))
                    End Sub)

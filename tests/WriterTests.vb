@@ -13,7 +13,7 @@ Public Class WriterTests
         OnUiThread(Sub()
                        Answer("Yes")
                        Dim writer = OpenMenu(Sub(menu)
-                                                menu.newGoal.Text = "3"
+                                                menu.newGoal.Text = FormatNumber(3, 1)
                                                 menu.newStart.PerformClick()
                                             End Sub)
                        WaitFor(Function() writer.method = 1)
@@ -37,11 +37,11 @@ Public Class WriterTests
                        Answer("Yes")
                        Dim writer = OpenMenu(Sub(menu)
                                                 menu.n2.Checked = True
-                                                menu.newGoal.Text = "1"
+                                                menu.newGoal.Text = FormatNumber(1.5, 1)
                                                 menu.newStart.PerformClick()
                                             End Sub)
                        WaitFor(Function() writer.method = 2)
-                       Assert.Equal(60, writer.goal)
+                       Assert.Equal(90, writer.goal)
                        writer.goal = 2
                        WaitFor(Function() writer.saveAndQuit.Available)
                        Assert.Equal(100, writer.progressBar.Value)
