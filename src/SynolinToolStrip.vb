@@ -4,9 +4,7 @@ Class SynolinToolStrip
     ''' <summary>
     ''' Skipping the base call leaves the strip with no border drawn.
     ''' </summary>
-    Protected Overrides Sub OnRenderToolStripBorder(ByVal e As System.Windows.Forms.ToolStripRenderEventArgs)
-        ' Instead of calling the base,
-        Return
+    Protected Overrides Sub OnRenderToolStripBorder(ByVal e As ToolStripRenderEventArgs)
     End Sub
 
     Protected Overrides Sub OnRenderImageMargin(ByVal e As ToolStripRenderEventArgs)
@@ -17,7 +15,6 @@ Class SynolinToolStrip
     End Sub
 
     Protected Overrides Sub OnRenderMenuItemBackground(ByVal e As ToolStripItemRenderEventArgs)
-        Dim rc As Rectangle = e.Item.ContentRectangle
         ' A hovered but disabled item gets the margin's WhiteSmoke, so it shows no highlight;
         ' unselected items paint nothing here.
         If (e.Item.Selected And (Not e.Item.Enabled)) Then
