@@ -47,17 +47,17 @@ Public Class Menu
             ' These are WM_KEYDOWN, WM_KEYUP, WM_SYSKEYDOWN and WM_SYSKEYUP. Key-down and key-up
             ' events are both eaten, so no half of a combination gets through.
             Case 256, 257, 260, 261
-                ' Virtual key 9 is Tab, and flags 32 is the Alt-down bit. The flags must match
-                ' exactly, so any other flag bit lets the key pass.
-                If lParam.vkCode = 9 AndAlso lParam.flags = 32 Then
+                ' Flags 32 is the Alt-down bit. The flags must match exactly, so any other
+                ' flag bit lets the key pass.
+                If lParam.vkCode = Keys.Tab AndAlso lParam.flags = 32 Then
                     blnEat = True
-                ElseIf lParam.vkCode = 27 AndAlso lParam.flags = 32 Then
+                ElseIf lParam.vkCode = Keys.Escape AndAlso lParam.flags = 32 Then
                     blnEat = True
-                ElseIf lParam.vkCode = 27 AndAlso lParam.flags = 0 Then
+                ElseIf lParam.vkCode = Keys.Escape AndAlso lParam.flags = 0 Then
                     blnEat = True
-                ElseIf lParam.vkCode = 91 AndAlso lParam.flags = 1 Then
+                ElseIf lParam.vkCode = Keys.LWin AndAlso lParam.flags = 1 Then
                     blnEat = True
-                ElseIf lParam.vkCode = 92 AndAlso lParam.flags = 1 Then
+                ElseIf lParam.vkCode = Keys.RWin AndAlso lParam.flags = 1 Then
                     blnEat = True
                 End If
         End Select
@@ -141,7 +141,7 @@ Public Class Menu
                     Writer.textArea.Text = System.IO.File.ReadAllText(fileName)
                     ' Words are split on spaces, CR and LF only, with empty pieces dropped. For
                     ' example, "a  b" + CRLF + "c" counts as 3.
-                    Dim words() As String = Writer.textArea.Text.Split(New Char() {" "c, Microsoft.VisualBasic.ChrW(13), Microsoft.VisualBasic.ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
+                    Dim words() As String = Writer.textArea.Text.Split(New Char() {" "c, ChrW(13), ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
                     Writer.goal = words.Length
                 End If
 
